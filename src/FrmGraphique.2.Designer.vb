@@ -1,0 +1,50 @@
+Partial Class FrmGraphique
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtLatitude As System.Windows.Forms.TextBox
+    Friend WithEvents LblLatitude As System.Windows.Forms.Label
+    Friend WithEvents PicGraph As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnTracer As System.Windows.Forms.Button
+    Friend WithEvents ApercuDialog As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents ImpDocument As System.Drawing.Printing.PrintDocument
+    Friend WithEvents BtnApercu As System.Windows.Forms.Button
+    Friend WithEvents BtnImprimer As System.Windows.Forms.Button
+    Friend WithEvents LblJour As System.Windows.Forms.Label
+    Friend WithEvents TxtJours As System.Windows.Forms.TextBox
+    Friend WithEvents BoiteErreur As System.Windows.Forms.ErrorProvider
+    Friend WithEvents GrpQuadrillage As System.Windows.Forms.GroupBox
+    Friend WithEvents LblQuadrillage1 As System.Windows.Forms.Label
+    Friend WithEvents TxtQuadrillage_H As System.Windows.Forms.TextBox
+    Friend WithEvents LblQuadrillage2 As System.Windows.Forms.Label
+    Friend WithEvents TxtQuadrillage_V As System.Windows.Forms.TextBox
+    Friend WithEvents LblAngle As System.Windows.Forms.Label
+    Friend WithEvents TxtAngle As System.Windows.Forms.TextBox
+    Friend WithEvents ColMois As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColLever As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColCoucher As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColDuree As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents GrilleLeverCoucher As System.Windows.Forms.DataGridView
+    Friend WithEvents GrpLeverCoucher As System.Windows.Forms.GroupBox
+    Friend WithEvents GlissiereJour As System.Windows.Forms.TrackBar
+    Friend WithEvents BtnMasque As System.Windows.Forms.Button
+    Friend WithEvents Commentaire As System.Windows.Forms.ToolTip
+    Friend WithEvents GrilleMasque As System.Windows.Forms.DataGridView
+    Friend WithEvents BtnMasque_OK As System.Windows.Forms.Button
+    Friend WithEvents CadreMasque As System.Windows.Forms.Panel
+    Private WithEvents BtnMasque_Annuler As System.Windows.Forms.Button
+    Private WithEvents BtnComMasques As System.Windows.Forms.Button
+    Friend WithEvents LblComMasques As System.Windows.Forms.Label
+    Friend WithEvents ColAngle As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColHauteur As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BtnAide As System.Windows.Forms.Button
+    Friend WithEvents BtnJours As System.Windows.Forms.Button
+    Friend WithEvents LblComJours As System.Windows.Forms.Label
+    Friend WithEvents GrpMois As System.Windows.Forms.Panel
+    Friend WithEvents TxtMois1 As System.Windows.Forms.TextBox
+    Friend WithEvents LblMois1 As System.Windows.Forms.Label
+    Friend WithEvents TxtMois12 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMois11 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMois10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMois9 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMois8 As System.Windows.Forms.TextBox
+End Class
