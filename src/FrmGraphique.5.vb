@@ -294,6 +294,19 @@ Partial Public Class FrmGraphique
       HauteurPage = ImpDocument.PrinterSettings.DefaultPageSettings.PrintableArea.Width
     End If
 
+    ' Mono leaves PrintableArea empty: the page stands in for it. A preview draws on an image of the
+    ' page (portrait under Mono). In print Mono gives no clip; the margins of e frame the page
+    ' (landscape), measured in points, the unit in which Mono places printed text.
+    If LargeurPage = 0 Then
+      LargeurPage = e.Graphics.VisibleClipBounds.Width
+      HauteurPage = e.Graphics.VisibleClipBounds.Height
+      If LargeurPage = 0 Then
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        LargeurPage = (e.MarginBounds.Width + 2 * e.MarginBounds.Left) * 0.72
+        HauteurPage = (e.MarginBounds.Height + 2 * e.MarginBounds.Top) * 0.72
+      End If
+    End If
+
     ' Masques runs after Tracer so that the hatching and red outline are drawn over the chart.
     Tracer(e.Graphics, LargeurPage, HauteurPage)
     Masques(e.Graphics, LargeurPage, HauteurPage)
@@ -314,7 +327,6 @@ Partial Public Class FrmGraphique
     If Not TestValidite(MonControl) Then
 
       BoiteErreur.SetError(MonControl, "La valeur doit être seulement numérique !")
-      MsgBox("La valeur doit être seulement numérique !", MsgBoxStyle.Exclamation, "DiagSol")
 
       TxtNom = MonControl.Name
 
@@ -331,6 +343,10 @@ Partial Public Class FrmGraphique
       ElseIf TxtNom = "TxtEpaisseur" Then
         MonControl.Text = 3
       End If
+
+      ' The text is reset before the message: under Mono the modal box repaints the chart, and
+      ' Tracer would otherwise read the non-numeric text and raise a message of its own, again and again.
+      MsgBox("La valeur doit être seulement numérique !", MsgBoxStyle.Exclamation, "DiagSol")
 
       MonControl.Select()
       MonControl.SelectionLength = MonControl.TextLength
