@@ -87,7 +87,6 @@ Partial Public Class FrmGraphique
         Jour = False
 
         GrpMois.Visible = False
-        CadreJours.Visible = False
         LblComJours.Visible = False
 
         With GrpMois

@@ -51,6 +51,9 @@ Public Class PanneauxTests
       Assert.False(Fenetre.GrpMois.Visible)
       Assert.All(Fenetre.GrpMois.Controls.OfType(Of TextBox)(), Sub(Boite) Assert.Equal("21", Boite.Text))
       Assert.Equal("7:34", LeverCoucher(Fenetre, 0)(1))
+      ' Opened again, the panel keeps its buttons.
+      Fenetre.BtnJours.PerformClick()
+      Assert.True(Fenetre.BtnJours_OK.Visible)
     End Using
   End Sub
 
