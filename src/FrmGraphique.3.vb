@@ -144,19 +144,24 @@ Partial Public Class FrmGraphique
         End Try
     End Sub
     Private Sub GrilleMasque_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrilleMasque.CellEndEdit
+        ' Under Mono a value typed in the new row is stored only once this event is over, and the
+        ' current cell then moves on: the edited cell itself is checked right after.
+        BeginInvoke(New Action(Of DataGridViewCell)(AddressOf ControleCellule), GrilleMasque.Rows(e.RowIndex).Cells(e.ColumnIndex))
+    End Sub
+    Private Sub ControleCellule(ByVal Cellule As DataGridViewCell)
         ' Efface le message d'erreur affiché si la cellule contient des chiffres
         Dim Nombre As Double
-        With GrilleMasque
+        With Cellule
             Try
                 ' An empty or Nothing cell raises an error so it follows the same path as
                 ' non-numeric text. Either way the value is cleared and the error text is set.
-                If .CurrentCell.Value = "" Or .CurrentCell.Value Is Nothing Then Err.Raise(vbObjectError + 1000)
-                Nombre = CDbl(.CurrentCell.Value)
-                .CurrentCell.ErrorText = ""
+                If .Value = "" Or .Value Is Nothing Then Err.Raise(vbObjectError + 1000)
+                Nombre = CDbl(.Value)
+                .ErrorText = ""
             Catch ex As Exception
                 MsgBox("La cellule doit contenir une valeur et celle-ci ne peut être que numérique !", MsgBoxStyle.Exclamation, "Diagsol")
-                .CurrentCell.Value = Nothing
-                .CurrentCell.ErrorText = "La cellule doit contenir une valeur et celle-ci ne peut être que numérique !"
+                .Value = Nothing
+                .ErrorText = "La cellule doit contenir une valeur et celle-ci ne peut être que numérique !"
             End Try
         End With
     End Sub

@@ -127,18 +127,22 @@ Public Class PanneauxTests
   Public Sub UneCelluleDuMasqueNAccepteQuUnNombre()
     Using Fenetre = Ouvrir()
       Fenetre.BtnMasque.PerformClick()
-      Fenetre.GrilleMasque.Rows.Add()
-      Dim Cellule = Fenetre.GrilleMasque.Rows(0).Cells(0)
-      Fenetre.GrilleMasque.CurrentCell = Cellule
-      Cellule.Value = "abc"
-      Dim Textes = Messages(Sub() Declencher(Fenetre.GrilleMasque, "OnCellEndEdit", New DataGridViewCellEventArgs(0, 0)))
+      Dim Grille = Fenetre.GrilleMasque
+      ' Typed into the new row, then left for the next cell, as a user enters a pair.
+      Dim Taper = Sub(Ligne As Integer, Colonne As Integer, Texte As String)
+                    Grille.CurrentCell = Grille.Rows(Ligne).Cells(Colonne)
+                    Grille.BeginEdit(True)
+                    Grille.EditingControl.Text = Texte
+                    Grille.CurrentCell = Grille.Rows(Ligne).Cells(1 - Colonne)
+                  End Sub
+      Assert.Empty(Messages(Sub() Taper(0, 0, "-30")))
+      Assert.Equal({"-30", ""}, {CStr(Grille.Rows(0).Cells(0).Value), Grille.Rows(0).Cells(0).ErrorText})
+      Dim Textes = Messages(Sub() Taper(0, 1, "abc"))
       Assert.Equal({"La cellule doit contenir une valeur et celle-ci ne peut être que numérique !"}, Textes)
-      Assert.Null(Cellule.Value)
-      Assert.NotEmpty(Cellule.ErrorText)
-      Fenetre.GrilleMasque.CurrentCell = Cellule
-      Cellule.Value = "12"
-      Assert.Empty(Messages(Sub() Declencher(Fenetre.GrilleMasque, "OnCellEndEdit", New DataGridViewCellEventArgs(0, 0))))
-      Assert.Equal("", Cellule.ErrorText)
+      Assert.Null(Grille.Rows(0).Cells(1).Value)
+      Assert.NotEmpty(Grille.Rows(0).Cells(1).ErrorText)
+      Assert.Empty(Messages(Sub() Taper(0, 1, "12")))
+      Assert.Equal("", Grille.Rows(0).Cells(1).ErrorText)
     End Using
   End Sub
 
