@@ -55,6 +55,8 @@ Partial Public Class FrmGraphique
         ImpDocument.DefaultPageSettings.Landscape = True
         ImpDocument.PrinterSettings.DefaultPageSettings.Landscape = True
 
+        ' Mono's preview keeps its own controller on the document: the printer's is given back.
+        ImpDocument.PrintController = New StandardPrintController
         ImpDocument.Print()
     End Sub
     Private Sub BtnAide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAide.Click

@@ -39,6 +39,9 @@ Public Class ImpressionTests
     Dim Dossier = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
     Dim Avant = If(IO.Directory.Exists(Dossier), IO.Directory.GetFiles(Dossier), New String() {})
     Using Fenetre = Ouvrir()
+      ' A preview first, as a user does, its page drawn before it is closed: the print must still
+      ' reach the printer.
+      PendantDialogue(Sub() Fenetre.BtnApercu.PerformClick(), Sub(Apercu) Apercu.Controls.OfType(Of PrintPreviewControl)().First().Refresh())
       Fenetre.BtnImprimer.PerformClick()
     End Using
     ' The PDF printer writes the job a moment later.
@@ -48,6 +51,7 @@ Public Class ImpressionTests
       If Fichier IsNot Nothing AndAlso IO.File.ReadAllText(Fichier).Contains("%%EOF") Then Exit For
       Threading.Thread.Sleep(200)
     Next
+    Assert.NotNull(Fichier)
     Dim Image = IO.Path.Combine(IO.Path.GetTempPath(), "diagsol-page")
     Process.Start("pdftoppm", "-png -r 30 -singlefile """ & Fichier & """ " & Image).WaitForExit()
     Using Page As New Bitmap(Image & ".png")
