@@ -31,8 +31,8 @@ Partial Public Class FrmGraphique
 #Region "Latitude"
 
     Private Sub BtnLatitude_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLatitude.Click
-        ' The toggle runs before the Try, so the panel flips even if loading fails, and the branch
-        ' below reads the new visibility.
+        ' The toggle runs before the Try, and the branch below reads the new visibility. A load that
+        ' fails is told and hides the panel again, which has then no table to search.
         GrpLatitude.Visible = Not (GrpLatitude.Visible)
         TxtRecherche.Select()
         Try
@@ -52,6 +52,8 @@ Partial Public Class FrmGraphique
                 Table = ChargerTable(Chemin & "\Latitude_Ville.mdb", "SELECT Villes, CP, Latitude FROM " & NomTable & ";", NomTable)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Diagsol")
+            GrpLatitude.Visible = False
         End Try
     End Sub
 

@@ -140,6 +140,8 @@ Partial Public Class FrmGraphique
             ' The cast throws for any editing control that is not a text box. That case is
             ' ignored, and such cells get no key filtering.
             Dim Cllr As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
+            ' The grid reuses its editing box: the handler is added once.
+            RemoveHandler Cllr.KeyPress, AddressOf Separateur
             AddHandler Cllr.KeyPress, AddressOf Separateur
         Catch ex As Exception
 
@@ -227,8 +229,9 @@ Partial Public Class FrmGraphique
             With Table
                 .CaseSensitive = False
                 ' Doubling the apostrophes keeps names that contain one from breaking the filter
-                ' expression. The trailing * makes this a starts-with match.
-                .DefaultView.RowFilter = Champ_Ville & " LIKE '" & TxtRecherche.Text.Replace("'", "''") & "*'"
+                ' expression, and brackets and wildcards typed are bracketed so that LIKE reads them
+                ' as plain characters. The trailing * makes this a starts-with match.
+                .DefaultView.RowFilter = Champ_Ville & " LIKE '" & System.Text.RegularExpressions.Regex.Replace(TxtRecherche.Text.Replace("'", "''"), "[\[\]*%]", "[$0]") & "*'"
                 ' The bar's maximum equals the row count and the counter runs from 1 to that
                 ' count, so Value never exceeds it. With no match, the loop does not run.
                 BarreProgress.Maximum = .DefaultView.Count

@@ -125,8 +125,9 @@ Partial Public Class FrmGraphique
             H_Texte = e.MeasureString("10°", Police1).Height
             L_Texte = e.MeasureString(TabMois(j), Police1).Width
 
-            ' P counts from the top, so the label is 90 - P. Multiples of 10 get the darker pen.
-            For P = 0 To 90 Step TxtQuadrillage_H.Text
+            ' P counts from the top, so the label is 90 - P. Multiples of 10 get the darker pen. A step
+            ' below 1, not yet set to 1 by Valider_Entree, counts as 1 so that the integer P moves on.
+            For P = 0 To 90 Step Math.Max(1, CSng(TxtQuadrillage_H.Text))
 
                 If P Mod 10 = 0 Then
                     e.DrawLine(StyloQuadrillage1, Marge_G, Marge_H + (P * R_Y), Largeur + Marge_G, Marge_H + (P * R_Y))
@@ -150,8 +151,8 @@ Partial Public Class FrmGraphique
             Next
 
             ' Labels are offset by Angle/2 so the centre reads 0°. With a step under 10, only
-            ' multiples of 10 are labelled.
-            For I = 0 To Angle Step TxtQuadrillage_V.Text
+            ' multiples of 10 are labelled. A step below 1 counts as 1, as for the lines above.
+            For I = 0 To Angle Step Math.Max(1, CSng(TxtQuadrillage_V.Text))
 
                 If I Mod 10 = 0 Then
                     e.DrawLine(StyloQuadrillage1, Marge_G + (I * R_X), Marge_H, Marge_G + (I * R_X), Hauteur + Marge_H)
@@ -365,6 +366,9 @@ Partial Public Class FrmGraphique
             TblHeures = Nothing
             Police.Dispose()
             Police1.Dispose()
+            For Each Stylo As Pen In StyloCourbe.Concat({StyloRec, StyloSud, StyloQuadrillage1, StyloQuadrillage2, StyloEst})
+                If Stylo IsNot Nothing Then Stylo.Dispose()
+            Next
         End Try
 
     End Sub

@@ -5,7 +5,8 @@ Partial Public Class FrmGraphique
 
   ''' <summary>
   ''' Each row of Tbl is sorted on its own, smallest first, by the integer before the first ":". An
-  ''' entry without ":" counts as 0, and two entries that both count as 0 are never swapped.
+  ''' entry without ":", or with no number before it, counts as 0, and two entries that both count as
+  ''' 0 are never swapped.
   ''' </summary>
   Public Sub Tri(ByRef Tbl(,) As String)
 
@@ -20,6 +21,7 @@ Partial Public Class FrmGraphique
         For K = J To Tbl.GetLength(1) - 1
           'Pour éviter que l'instruction provoque une erreur lors de la conversion car le 1er caractère serait avant les 2 points..
           On Error Resume Next
+          A1 = 0 : A2 = 0
           P = InStr(Tbl(I, J), ":")
           If P <> 0 Then A1 = CInt(Mid(Tbl(I, J), 1, P - 1)) Else A1 = 0
           P = InStr(Tbl(I, K), ":")
@@ -80,6 +82,8 @@ Partial Public Class FrmGraphique
       J += 1
 
     Next
+
+    PoliceLegende.Dispose()
 
   End Sub
 
@@ -148,7 +152,8 @@ Partial Public Class FrmGraphique
   '''<param name="Tbl">Tableau contenant les résultats</param>
   Public Sub AnglesMasques(ByRef Tbl(,) As Single)
     Dim I As Integer
-    ' A cell that CSng cannot convert ends the read; the points already read are kept.
+    ' A cell that CSng cannot convert ends the read; the points already read are kept, the row that
+    ' failed is dropped.
     Try
       With GrilleMasque
         ' The last grid row is never read. In a DataGridView that lets users add rows, that row is
@@ -163,7 +168,7 @@ Partial Public Class FrmGraphique
       End With
 
     Catch ex As Exception
-
+      If I > 0 Then ReDim Preserve Tbl(1, I - 1)
     End Try
   End Sub
 
@@ -225,6 +230,8 @@ Partial Public Class FrmGraphique
       ControleGrilleAngle = True
 
     Catch ex As Exception
+      ' A cell that holds text fails in the comparisons above, before any message is set.
+      If TypeOf ex Is InvalidCastException Then ValeurRetour = "La cellule doit contenir une valeur et celle-ci ne peut être que numérique !"
       ControleGrilleAngle = False
     End Try
   End Function

@@ -4,8 +4,8 @@ Module ModGeneral
 
   ''' <summary>Cette procédure permet l'identification le séparateur décimal du système</summary>
   Public Sub SeparateurDecimal()
-    ' This reads the installed UI culture, not the current one.
-    Dim Separateur As Globalization.CultureInfo = Globalization.CultureInfo.InstalledUICulture
+    ' This reads the current culture, the one with which the entries are converted to numbers.
+    Dim Separateur As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
     Dim numInfo As Globalization.NumberFormatInfo = Separateur.NumberFormat
     ModGeneral.Separateur = numInfo.NumberDecimalSeparator
   End Sub

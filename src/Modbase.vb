@@ -21,14 +21,16 @@ Module Modbase
 
     Connexion.Open()
 
-    Adaptateur = New OleDbDataAdapter(SQL, Connexion)
-    Ensemble = New DataSet()
-    ' The filled table is given the name TableACharger, which is the key read back just below.
-    Adaptateur.Fill(Ensemble, TableACharger)
+    Try
+      Adaptateur = New OleDbDataAdapter(SQL, Connexion)
+      Ensemble = New DataSet()
+      ' The filled table is given the name TableACharger, which is the key read back just below.
+      Adaptateur.Fill(Ensemble, TableACharger)
+    Finally
+      Connexion.Close()
+    End Try
 
     Dim Temp As DataTable = Ensemble.Tables(TableACharger)
-
-    Connexion.Close()
 
     ChargerTable = Temp
 

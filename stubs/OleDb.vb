@@ -10,9 +10,20 @@ Namespace Global.System.Data.OleDb
 
   Public Class OleDbConnection
 
-    Public Property ConnectionString As String = ""
+    Private Chaine As String = ""
 
     Friend Connexion As SqliteConnection
+
+    ''' <summary>As with the provider replaced, it can be changed only while the connection is closed.</summary>
+    Public Property ConnectionString As String
+      Get
+        Return Chaine
+      End Get
+      Set(ByVal Valeur As String)
+        If Connexion IsNot Nothing AndAlso Connexion.State = ConnectionState.Open Then Throw New InvalidOperationException("The connection string can only be changed while the connection is closed.")
+        Chaine = Valeur
+      End Set
+    End Property
 
     Public Sub Open()
       Dim Fichier As String = ""

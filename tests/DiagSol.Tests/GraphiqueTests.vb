@@ -22,6 +22,14 @@ Public Class GraphiqueTests
       Fenetre.TxtLatitude.Text = "-30"
       Fenetre.BtnTracer.PerformClick()
       Assert.Equal({"janvier", "5:11", "18:47", "13:35"}, LeverCoucher(Fenetre, 0))
+      ' Grid steps below 1 that a repaint meets before the boxes are left: the drawing ends.
+      Fenetre.TxtQuadrillage_H.Text = CStr(0.5)
+      Fenetre.TxtQuadrillage_V.Text = CStr(0.4)
+      Dim Trace As New Threading.Thread(Sub() Fenetre.Tracer(Graphics.FromImage(New Bitmap(800, 600)), 800, 600))
+      Trace.Start()
+      Dim Fini = Trace.Join(TimeSpan.FromSeconds(30))
+      If Not Fini Then Trace.Abort()
+      Assert.True(Fini)
     End Using
   End Sub
 
@@ -49,13 +57,20 @@ Public Class GraphiqueTests
 
   <Fact>
   Public Sub UnPointOuUneVirguleTapesDeviennentLeSeparateurDuSysteme()
-    Using Fenetre = Ouvrir()
-      For Each Touche In {"."c, ","c, "5"c}
-        Dim Frappe As New KeyPressEventArgs(Touche)
-        Declencher(Fenetre.TxtLatitude, "OnKeyPress", Frappe)
-        Assert.Equal(If(Touche = "5"c, "5", DiagSol.ModGeneral.Separateur), CStr(Frappe.KeyChar))
-      Next
-    End Using
+    ' The separator is the one of the user's settings, with which the entries are read.
+    Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+    Try
+      Using Fenetre = Ouvrir()
+        For Each Touche In {"."c, ","c, "5"c}
+          Dim Frappe As New KeyPressEventArgs(Touche)
+          Declencher(Fenetre.TxtLatitude, "OnKeyPress", Frappe)
+          Assert.Equal(If(Touche = "5"c, "5", ","), CStr(Frappe.KeyChar))
+        Next
+      End Using
+    Finally
+      Threading.Thread.CurrentThread.CurrentCulture = Culture
+    End Try
   End Sub
 
   <Fact>

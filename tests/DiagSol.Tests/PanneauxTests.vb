@@ -28,7 +28,18 @@ Public Class PanneauxTests
   Public Sub LaRechercheParCodePostalGardeLesZerosEnTete()
     Using Fenetre = Ouvrir()
       Dim Villes = Trouver(Of DataGridView)(Fenetre, "GrilleVilles")
-      Fenetre.BtnLatitude.PerformClick()
+      Dim Base = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(FrmGraphique).Assembly.Location), "Latitude_Ville.mdb")
+      ' Without its database the panel says so and stays closed.
+      IO.File.Move(Base, Base & ".absente")
+      Try
+        Assert.Single(Messages(Sub() Fenetre.BtnLatitude.PerformClick()))
+        Assert.False(Fenetre.GrpLatitude.Visible)
+      Finally
+        IO.File.Move(Base & ".absente", Base)
+      End Try
+      ' A load that fails leaves the shared connection closed for the next one.
+      Assert.ThrowsAny(Of Exception)(Function() ChargerTable(Base, "SELECT * FROM Absente;", "Absente"))
+      Assert.Empty(Messages(Sub() Fenetre.BtnLatitude.PerformClick()))
       Fenetre.OptVille2.Checked = True
       Fenetre.TxtRecherche.Text = "06"
       Assert.Equal("Champ de recherche (5 villes)", Fenetre.LblNomVille.Text)
