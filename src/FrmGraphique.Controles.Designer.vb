@@ -5,7 +5,7 @@ Partial Class FrmGraphique
     Friend WithEvents LblLatitude As System.Windows.Forms.Label
     Friend WithEvents PicGraph As System.Windows.Forms.PictureBox
     Friend WithEvents BtnTracer As System.Windows.Forms.Button
-    Friend WithEvents ApercuDialog As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents BoiteApercu As System.Windows.Forms.PrintPreviewDialog
     Friend WithEvents ImpDocument As System.Drawing.Printing.PrintDocument
     Friend WithEvents BtnApercu As System.Windows.Forms.Button
     Friend WithEvents BtnImprimer As System.Windows.Forms.Button

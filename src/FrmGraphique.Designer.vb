@@ -19,7 +19,7 @@ Partial Class FrmGraphique
         Dim DataGridViewCellStyle9 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Me.TxtLatitude = New System.Windows.Forms.TextBox
         Me.LblLatitude = New System.Windows.Forms.Label
-        Me.ApercuDialog = New System.Windows.Forms.PrintPreviewDialog
+        Me.BoiteApercu = New System.Windows.Forms.PrintPreviewDialog
         Me.ImpDocument = New System.Drawing.Printing.PrintDocument
         Me.LblJour = New System.Windows.Forms.Label
         Me.TxtJours = New System.Windows.Forms.TextBox
@@ -101,7 +101,7 @@ Partial Class FrmGraphique
         Me.TxtConversion2 = New System.Windows.Forms.TextBox
         Me.BtnQuitter = New System.Windows.Forms.Button
         Me.BtnConversion_Annuler = New System.Windows.Forms.Button
-        Me.BtnCOnversion_OK = New System.Windows.Forms.Button
+        Me.BtnConversion_OK = New System.Windows.Forms.Button
         Me.BtnComJours = New System.Windows.Forms.Button
         Me.BtnJours_Annuler = New System.Windows.Forms.Button
         Me.BtnJours_OK = New System.Windows.Forms.Button
@@ -153,15 +153,15 @@ Partial Class FrmGraphique
         Me.LblLatitude.Text = "Latitude"
         Me.LblLatitude.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'ApercuDialog
+        'BoiteApercu
         '
-        Me.ApercuDialog.AutoScrollMargin = New System.Drawing.Size(0, 0)
-        Me.ApercuDialog.AutoScrollMinSize = New System.Drawing.Size(0, 0)
-        Me.ApercuDialog.ClientSize = New System.Drawing.Size(400, 300)
-        Me.ApercuDialog.Enabled = True
-        Me.ApercuDialog.Icon = CType(resources.GetObject("ApercuDialog.Icon"), System.Drawing.Icon)
-        Me.ApercuDialog.Name = "BoiteApercu"
-        Me.ApercuDialog.Visible = False
+        Me.BoiteApercu.AutoScrollMargin = New System.Drawing.Size(0, 0)
+        Me.BoiteApercu.AutoScrollMinSize = New System.Drawing.Size(0, 0)
+        Me.BoiteApercu.ClientSize = New System.Drawing.Size(400, 300)
+        Me.BoiteApercu.Enabled = True
+        Me.BoiteApercu.Icon = CType(resources.GetObject("BoiteApercu.Icon"), System.Drawing.Icon)
+        Me.BoiteApercu.Name = "BoiteApercu"
+        Me.BoiteApercu.Visible = False
         '
         'LblJour
         '
@@ -999,7 +999,7 @@ Partial Class FrmGraphique
         '
         Me.GrpConversion.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.GrpConversion.Controls.Add(Me.BtnConversion_Annuler)
-        Me.GrpConversion.Controls.Add(Me.BtnCOnversion_OK)
+        Me.GrpConversion.Controls.Add(Me.BtnConversion_OK)
         Me.GrpConversion.Controls.Add(Me.LblConversion2)
         Me.GrpConversion.Controls.Add(Me.LblConversion1)
         Me.GrpConversion.Controls.Add(Me.TxtConversion2)
@@ -1062,15 +1062,15 @@ Partial Class FrmGraphique
         Me.Commentaire.SetToolTip(Me.BtnConversion_Annuler, "Vider la grille et effacer les masques")
         Me.BtnConversion_Annuler.UseVisualStyleBackColor = True
         '
-        'BtnCOnversion_OK
+        'BtnConversion_OK
         '
-        Me.BtnCOnversion_OK.Image = My.Resources.Resources.OK2
-        Me.BtnCOnversion_OK.Location = New System.Drawing.Point(6, 56)
-        Me.BtnCOnversion_OK.Name = "BtnCOnversion_OK"
-        Me.BtnCOnversion_OK.Size = New System.Drawing.Size(27, 23)
-        Me.BtnCOnversion_OK.TabIndex = 45
-        Me.Commentaire.SetToolTip(Me.BtnCOnversion_OK, "Tracer les masques")
-        Me.BtnCOnversion_OK.UseVisualStyleBackColor = True
+        Me.BtnConversion_OK.Image = My.Resources.Resources.OK2
+        Me.BtnConversion_OK.Location = New System.Drawing.Point(6, 56)
+        Me.BtnConversion_OK.Name = "BtnConversion_OK"
+        Me.BtnConversion_OK.Size = New System.Drawing.Size(27, 23)
+        Me.BtnConversion_OK.TabIndex = 45
+        Me.Commentaire.SetToolTip(Me.BtnConversion_OK, "Tracer les masques")
+        Me.BtnConversion_OK.UseVisualStyleBackColor = True
         '
         'BtnComJours
         '

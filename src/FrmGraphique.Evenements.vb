@@ -44,7 +44,7 @@ Partial Public Class FrmGraphique
         ImpDocument.DefaultPageSettings.Landscape = True
         ImpDocument.PrinterSettings.DefaultPageSettings.Landscape = True
 
-        With ApercuDialog
+        With BoiteApercu
             .Height = Me.Height
             .Width = Me.Width
             .Document = ImpDocument
@@ -112,7 +112,7 @@ Partial Public Class FrmGraphique
             BtnConversion.Text = ">"
         End If
     End Sub
-    Private Sub BtnCOnversion_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCOnversion_OK.Click
+    Private Sub BtnConversion_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConversion_OK.Click
         ' #VALEUR! is the error marker written by TxtConversion1_TextChanged. It must never reach
         ' TxtLatitude.
         If TxtConversion2.Text <> "#VALEUR!" And TxtConversion2.Text <> "" Then
@@ -139,10 +139,10 @@ Partial Public Class FrmGraphique
         Try
             ' The cast throws for any editing control that is not a text box. That case is
             ' ignored, and such cells get no key filtering.
-            Dim Cllr As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
+            Dim ZoneSaisie As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
             ' The grid reuses its editing box: the handler is added once.
-            RemoveHandler Cllr.KeyPress, AddressOf Separateur
-            AddHandler Cllr.KeyPress, AddressOf Separateur
+            RemoveHandler ZoneSaisie.KeyPress, AddressOf Separateur
+            AddHandler ZoneSaisie.KeyPress, AddressOf Separateur
         Catch ex As Exception
 
         End Try

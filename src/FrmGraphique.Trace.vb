@@ -447,7 +447,7 @@ Partial Public Class FrmGraphique
         Dim Police As Font = New Font("Microsoft Sans Serif", 8, FontStyle.Bold)
         Dim H_Texte, L_Texte As Single
         Dim StyloTirer As Pen = New Pen(Color.Black, 2)
-        Dim X1 As Integer
+        Dim DeuxPoints As Integer
         Dim X2, Y2 As Single
         Dim I, J As Integer
         Dim X_Pred, X_Suiv, Y_Pred, Y_Suiv As Single
@@ -465,12 +465,12 @@ Partial Public Class FrmGraphique
 
             For J = 0 To TblHeures.GetLength(1) - 1
 
-                X1 = InStr(TblHeures(I, J), ":")
+                DeuxPoints = InStr(TblHeures(I, J), ":")
 
-                If X1 <> 0 Then
+                If DeuxPoints <> 0 Then
 
-                    X_Suiv = CSng(Mid(TblHeures(I, J), 1, X1 - 1))
-                    Y_Suiv = CSng(Mid(TblHeures(I, J), X1 + 1, Len(TblHeures(I, J)) - X1))
+                    X_Suiv = CSng(Mid(TblHeures(I, J), 1, DeuxPoints - 1))
+                    Y_Suiv = CSng(Mid(TblHeures(I, J), DeuxPoints + 1, Len(TblHeures(I, J)) - DeuxPoints))
 
                     ' Row 12 onward (13 h and later) anchors its label at the first valid point of
                     ' the row. Earlier hours use the last one. X_Heure is reset to 0 after each

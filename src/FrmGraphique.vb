@@ -56,7 +56,7 @@ Partial Public Class FrmGraphique
     Friend WithEvents TxtConversion2 As System.Windows.Forms.TextBox
     Friend WithEvents LblConversion2 As System.Windows.Forms.Label
     Friend WithEvents LblConversion1 As System.Windows.Forms.Label
-    Friend WithEvents BtnCOnversion_OK As System.Windows.Forms.Button
+    Friend WithEvents BtnConversion_OK As System.Windows.Forms.Button
     Friend WithEvents BtnAngle As System.Windows.Forms.Button
 
     ''' <summary>

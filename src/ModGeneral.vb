@@ -5,9 +5,9 @@ Module ModGeneral
   ''' <summary>Cette procédure permet l'identification le séparateur décimal du système</summary>
   Public Sub SeparateurDecimal()
     ' This reads the current culture, the one with which the entries are converted to numbers.
-    Dim Separateur As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
-    Dim numInfo As Globalization.NumberFormatInfo = Separateur.NumberFormat
-    ModGeneral.Separateur = numInfo.NumberDecimalSeparator
+    Dim Culture As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
+    Dim numInfo As Globalization.NumberFormatInfo = Culture.NumberFormat
+    Separateur = numInfo.NumberDecimalSeparator
   End Sub
 
   ''' <summary>Cette procédure permet de confirmer si le signe est bien celui qui est utilisé par le système</summary>

@@ -119,13 +119,13 @@ Public Class GraphiqueTests
       Fenetre.TxtConversion1.Text = "45°30'36"""
       Assert.Equal(CStr(45.51), Fenetre.TxtConversion2.Text)
       Fenetre.TxtConversion1.Text = "45°30'36"" S"
-      Fenetre.BtnCOnversion_OK.PerformClick()
+      Fenetre.BtnConversion_OK.PerformClick()
       Assert.Equal(CStr(-45.51), Fenetre.TxtLatitude.Text)
       Assert.Equal("4:33", LeverCoucher(Fenetre, 0)(1))
       ' A one-digit minute is refused, and OK then leaves the latitude alone.
       Fenetre.TxtConversion1.Text = "45°3'36"""
       Assert.Equal("#VALEUR!", Fenetre.TxtConversion2.Text)
-      Fenetre.BtnCOnversion_OK.PerformClick()
+      Fenetre.BtnConversion_OK.PerformClick()
       Assert.Equal(CStr(-45.51), Fenetre.TxtLatitude.Text)
       Trouver(Of Button)(Fenetre, "BtnConversion_Annuler").PerformClick()
       Assert.Equal({"", ""}, {Fenetre.TxtConversion1.Text, Fenetre.TxtConversion2.Text})
