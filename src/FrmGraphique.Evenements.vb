@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
 
 #Region " Frm Graphique "
@@ -385,7 +383,7 @@ Partial Public Class FrmGraphique
                 Minutes = CDbl(Mid(Latitude, InStr(Latitude, "'", vbBinaryCompare) - 2, 2)) / 60
                 Secondes = CDbl(Mid(Latitude, InStr(Latitude, """", vbBinaryCompare) - 2, 2)) / 3600
                 'Latitude négative si elle est au sud
-                TxtConversion2.Text = IIf(InStr(Latitude, "s", vbBinaryCompare) <> 0 Or InStr(Latitude, "S", vbBinaryCompare) <> 0, "-", "") & Math.Round(CDbl(Degres + Minutes + Secondes), 3)
+                TxtConversion2.Text = IIf(InStr(Latitude, "s", vbBinaryCompare) <> 0 Or InStr(Latitude, "S", vbBinaryCompare) <> 0, "-", "") & Math.Round(Degres + Minutes + Secondes, 3)
             End If
 
         Catch ex As Exception

@@ -1,6 +1,3 @@
-Imports System.Drawing.Drawing2D
-
-
 Partial Public Class FrmGraphique
     Inherits System.Windows.Forms.Form
 
@@ -24,7 +21,6 @@ Partial Public Class FrmGraphique
         Dim Police1 As Font = New Font("Microsoft Sans Serif", 8, FontStyle.Bold)
         Dim StyloRec As Pen = New Pen(Color.Black, 3)
         Dim StyloCourbe(11) As Pen
-        Dim StyloSud As Pen = New Pen(Color.Black, 2)
         Dim StyloQuadrillage1 As Pen = New Pen(Color.Black, 1)
         Dim StyloQuadrillage2 As Pen = New Pen(Color.LightBlue, 1)
         Dim StyloEst As Pen = New Pen(Color.Red, 2)
@@ -366,7 +362,7 @@ Partial Public Class FrmGraphique
             TblHeures = Nothing
             Police.Dispose()
             Police1.Dispose()
-            For Each Stylo As Pen In StyloCourbe.Concat({StyloRec, StyloSud, StyloQuadrillage1, StyloQuadrillage2, StyloEst})
+            For Each Stylo As Pen In StyloCourbe.Concat({StyloRec, StyloQuadrillage1, StyloQuadrillage2, StyloEst})
                 If Stylo IsNot Nothing Then Stylo.Dispose()
             Next
         End Try

@@ -1,9 +1,3 @@
-Imports System.Drawing.Drawing2D.GraphicsPath
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Convert
-Imports System.Math
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmGraphique
     Inherits System.Windows.Forms.Form

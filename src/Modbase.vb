@@ -30,9 +30,7 @@ Module Modbase
       Connexion.Close()
     End Try
 
-    Dim Temp As DataTable = Ensemble.Tables(TableACharger)
-
-    ChargerTable = Temp
+    ChargerTable = Ensemble.Tables(TableACharger)
 
   End Function
 
